@@ -1,0 +1,29 @@
+Public Class SMS
+
+    Private Sub gnd_Click(sender As Object, e As EventArgs) Handles gnd.Click
+        If kn.Text <> "" AndAlso ka.Text <> "" AndAlso si.Text <> "" AndAlso org.Text <> "" AndAlso no.Text <> "" AndAlso msj.Text <> "" Then
+            Dim data As String = ""
+            Dim kullanici_no As String = kn.Text
+            Dim kullanici_adi As String = ka.Text
+            Dim sifre As String = si.Text
+            Dim gonderen As String = org.Text
+            Dim tel As String = no.Text
+            Dim mesaj As String = msj.Text
+
+            Dim table As String = "<sms><kno>" & System.Security.SecurityElement.Escape(kullanici_no) & "</kno><kulad>" & System.Security.SecurityElement.Escape(kullanici_adi) & "</kulad> <sifre>" & System.Security.SecurityElement.Escape(sifre) & "</sifre> <gonderen>" & System.Security.SecurityElement.Escape(gonderen) & "</gonderen> <telmesajlar> "
+            table += "<telmesaj> "
+            table += "<tel>" & System.Security.SecurityElement.Escape(tel) & "</tel><mesaj>" & System.Security.SecurityElement.Escape(mesaj) & "</mesaj> </telmesaj> "
+            table += "</telmesajlar> "
+            table += "<tur>standart</tur> "
+            table += "</sms>"
+            table = data & "data=" & System.Uri.EscapeDataString(table)
+            Dim client As New System.Net.WebClient
+            client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
+            Dim postArray = System.Text.Encoding.ASCII.GetBytes(table)
+            Dim myenter = client.UploadData("http://www.torneren.example/panel/smsgonderposttekli.php", "POST", postArray)
+            cvp.Text = System.Text.Encoding.ASCII.GetString(myenter)
+        Else
+            MessageBox.Show("Tüm alanları girmeniz gerekir.")
+        End If
+    End Sub
+End Class
