@@ -37,7 +37,7 @@ namespace SmsGateway
             new Thread(() => { while (listener.IsListening) try { Handle(listener.GetContext()); } catch (Exception e) { Console.Error.WriteLine(e.Message); } }) { IsBackground = true }.Start();
         }
 
-        public void Stop() { listener.Close(); }
+        public void Stop() { listener.Stop(); listener.Close(); }
 
         void Handle(HttpListenerContext context)
         {
