@@ -20,8 +20,8 @@ Public Class SMS
             Dim client As New System.Net.WebClient
             client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
             Dim postArray = System.Text.Encoding.ASCII.GetBytes(table)
-            Dim myenter = client.UploadData("http://www.torneren.example/panel/smsgonderposttekli.php", "POST", postArray)
-            cvp.Text = System.Text.Encoding.ASCII.GetString(myenter)
+            Dim myenter = client.UploadData("https://www.torneren.example/panel/smsgonderposttekli.php", "POST", postArray)
+            cvp.Text = System.Text.Encoding.UTF8.GetString(myenter)
         Else
             MessageBox.Show("Tüm alanları girmeniz gerekir.")
         End If

@@ -9,7 +9,8 @@ Public Class SMSTests
         Dim gateway As New Gateway("1001", "ali", "gizli", 5)
         gateway.Start(port)
         Try
-            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & (port + 1))
+            ServicePointManager.ServerCertificateValidationCallback = Function(s, certificate, chain, errors) certificate.GetCertHashString() = gateway.Certificate.GetCertHashString()
             Dim form As New TORNEREN.SMS()
             form.Show()
             Dim fields As New Dictionary(Of String, String) From {{"ka", "ali"}, {"si", "gizli"}, {"kn", "1001"}, {"org", "ORJ"}, {"no", "905551112233"}, {"msj", "selam"}}

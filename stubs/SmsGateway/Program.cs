@@ -1,6 +1,8 @@
 // Stand-in for the SMS provider's server, which can't be had here. One account, kept in memory.
 // Start: mono SmsGateway.exe PORT CUSTOMERNO USERNAME PASSWORD CREDIT
 // Answers the web service's seven SOAP 1.1 operations and the panel's POST .../panel/smsgonderposttekli.php.
+// PORT + 1 is a proxy for the panel's HTTPS: it takes CONNECT, speaks TLS with SmsGateway.pfx
+// (a self-signed certificate for www.torneren.example) and hands the request on to PORT.
 // HerBirNumarayaFarkliSmsGonder's numaramesaj: one "number:message" pair a line.
 // zaman: empty for now, else a time such as "2027-01-31 14:30"; GunlukRaporSorgula's tarih: yyyy-MM-dd.
 using System;
@@ -9,8 +11,13 @@ using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Net;
+using System.Net.Security;
+using System.Net.Sockets;
+using System.Security.Authentication;
+using System.Security.Cryptography.X509Certificates;
 using System.Text;
 using System.Threading;
+using System.Threading.Tasks;
 using System.Xml.Linq;
 
 namespace SmsGateway
@@ -24,6 +31,8 @@ namespace SmsGateway
         readonly List<Sending> sendings = new List<Sending>();
         readonly Dictionary<string, string> senderNames = new Dictionary<string, string>();
         readonly HttpListener listener = new HttpListener();
+        public readonly X509Certificate2 Certificate = new X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SmsGateway.pfx"), "");
+        TcpListener tunnel;
 
         public Gateway(string customerNo, string userName, string password, int credit)
         {
@@ -35,9 +44,30 @@ namespace SmsGateway
             listener.Prefixes.Add("http://*:" + port + "/");
             listener.Start();
             new Thread(() => { while (listener.IsListening) try { Handle(listener.GetContext()); } catch (Exception e) { Console.Error.WriteLine(e.Message); } }) { IsBackground = true }.Start();
+            tunnel = new TcpListener(IPAddress.Loopback, port + 1);
+            tunnel.Start();
+            new Thread(() => { while (listener.IsListening) try { TcpClient client = tunnel.AcceptTcpClient(); new Thread(() => { try { Tunnel(client, port); } catch (Exception e) { Console.Error.WriteLine(e.Message); } }) { IsBackground = true }.Start(); } catch (Exception e) { Console.Error.WriteLine(e.Message); } }) { IsBackground = true }.Start();
         }
 
-        public void Stop() { listener.Stop(); listener.Close(); }
+        public void Stop() { listener.Stop(); listener.Close(); tunnel.Stop(); }
+
+        void Tunnel(TcpClient client, int port)
+        {
+            using (client)
+            using (var inner = new TcpClient("127.0.0.1", port))
+            {
+                NetworkStream stream = client.GetStream();
+                string head = "";
+                int b;
+                while (!head.EndsWith("\r\n\r\n") && (b = stream.ReadByte()) >= 0) head += (char)b;
+                if (!head.StartsWith("CONNECT ")) return;
+                byte[] established = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established\r\n\r\n");
+                stream.Write(established, 0, established.Length);
+                var tls = new SslStream(stream);
+                tls.AuthenticateAsServer(Certificate, false, SslProtocols.Tls12, false);
+                Task.WaitAny(tls.CopyToAsync(inner.GetStream()), inner.GetStream().CopyToAsync(tls));
+            }
+        }
 
         void Handle(HttpListenerContext context)
         {
@@ -58,7 +88,7 @@ namespace SmsGateway
                     new XElement(urn + (operation.Name.LocalName + "Response"), new XElement(urn + "return", text)))).ToString(SaveOptions.DisableFormatting);
                 context.Response.ContentType = "text/xml; charset=utf-8";
             }
-            byte[] answer = Encoding.ASCII.GetBytes(text);
+            byte[] answer = Encoding.UTF8.GetBytes(text);
             context.Response.OutputStream.Write(answer, 0, answer.Length);
             context.Response.Close();
         }
