@@ -10,18 +10,18 @@ Public Class SMS
             Dim tel As String = no.Text
             Dim mesaj As String = msj.Text
 
-            Dim table As String = "<sms><kno>" & System.Security.SecurityElement.Escape(kullanici_no) & "</kno><kulad>" & System.Security.SecurityElement.Escape(kullanici_adi) & "</kulad> <sifre>" & System.Security.SecurityElement.Escape(sifre) & "</sifre> <gonderen>" & System.Security.SecurityElement.Escape(gonderen) & "</gonderen> <telmesajlar> "
-            table += "<telmesaj> "
-            table += "<tel>" & System.Security.SecurityElement.Escape(tel) & "</tel><mesaj>" & System.Security.SecurityElement.Escape(mesaj) & "</mesaj> </telmesaj> "
-            table += "</telmesajlar> "
-            table += "<tur>standart</tur> "
-            table += "</sms>"
-            table = data & "data=" & System.Uri.EscapeDataString(table)
+            Dim postData As String = "<sms><kno>" & System.Security.SecurityElement.Escape(kullanici_no) & "</kno><kulad>" & System.Security.SecurityElement.Escape(kullanici_adi) & "</kulad> <sifre>" & System.Security.SecurityElement.Escape(sifre) & "</sifre> <gonderen>" & System.Security.SecurityElement.Escape(gonderen) & "</gonderen> <telmesajlar> "
+            postData += "<telmesaj> "
+            postData += "<tel>" & System.Security.SecurityElement.Escape(tel) & "</tel><mesaj>" & System.Security.SecurityElement.Escape(mesaj) & "</mesaj> </telmesaj> "
+            postData += "</telmesajlar> "
+            postData += "<tur>standart</tur> "
+            postData += "</sms>"
+            postData = data & "data=" & System.Uri.EscapeDataString(postData)
             Dim client As New System.Net.WebClient
             client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-            Dim postArray = System.Text.Encoding.ASCII.GetBytes(table)
-            Dim myenter = client.UploadData("https://www.torneren.example/panel/smsgonderposttekli.php", "POST", postArray)
-            cvp.Text = System.Text.Encoding.UTF8.GetString(myenter)
+            Dim postArray = System.Text.Encoding.ASCII.GetBytes(postData)
+            Dim response = client.UploadData("https://www.torneren.example/panel/smsgonderposttekli.php", "POST", postArray)
+            cvp.Text = System.Text.Encoding.UTF8.GetString(response)
         Else
             MessageBox.Show("Tüm alanları girmeniz gerekir.")
         End If
