@@ -2,7 +2,6 @@ Public Class SMS
 
     Private Sub gnd_Click(sender As Object, e As EventArgs) Handles gnd.Click
         If kn.Text <> "" AndAlso ka.Text <> "" AndAlso si.Text <> "" AndAlso org.Text <> "" AndAlso no.Text <> "" AndAlso msj.Text <> "" Then
-            Dim data As String = ""
             Dim kullanici_no As String = kn.Text
             Dim kullanici_adi As String = ka.Text
             Dim sifre As String = si.Text
@@ -16,7 +15,7 @@ Public Class SMS
             postData += "</telmesajlar> "
             postData += "<tur>standart</tur> "
             postData += "</sms>"
-            postData = data & "data=" & System.Uri.EscapeDataString(postData)
+            postData = "data=" & System.Uri.EscapeDataString(postData)
             Dim client As New System.Net.WebClient
             client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
             Dim postArray = System.Text.Encoding.ASCII.GetBytes(postData)
